@@ -46,7 +46,7 @@ Partial Public Class frmMain
         End If
     End Function
 
-    Private Sub SaveProjectItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub SaveProjectItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSaveProject.ItemClick
         ' These five states block saving. Any other state, DemoMode included, lets the save go
         ' ahead.
         If Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderBegun Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderLate Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderEnded Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.DemoDelay Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.LicenceNotFound Then
@@ -58,7 +58,7 @@ Partial Public Class frmMain
         AppContext.AppConfig.ShowAlert(Me, AlertControl1, My.Resources.System_SaveProjectDone, (AppContext.AppConfig.ProjectInfo.ProjectTitle & My.Resources.SaveProjectDone))
     End Sub
 
-    Private Sub NewProjectItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub NewProjectItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewProject.ItemClick
         ' Uses the same five blocking states as saving and opening. Keep the three lists in step
         ' when a state is added.
         If Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderBegun Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderLate Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderEnded Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.DemoDelay Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.LicenceNotFound Then
@@ -70,7 +70,7 @@ Partial Public Class frmMain
         newProjectForm.ShowDialog()
     End Sub
 
-    Private Sub OpenProjectItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub OpenProjectItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOpen.ItemClick
         If Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderBegun Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderLate Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.OrderEnded Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.DemoDelay Or Licensing.ActiveSession.GetLicence().GetState() = LicenseModel.LicenseStatus.LicenceNotFound Then
             frmAlert.ShowMessage(My.Resources.NoPermissions_SoftwareLicenceExpired)
             Exit Sub
@@ -142,7 +142,7 @@ Partial Public Class frmMain
     ''' its column rows. Cell order: 0 table name, 2 identity column, 3 column name, 4 data type, 5
     ''' length, 6 nullable, 7 description.
     ''' </summary>
-    Private Sub OnFocusedNodeChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraTreeList.FocusedNodeChangedEventArgs)
+    Private Sub OnFocusedNodeChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraTreeList.FocusedNodeChangedEventArgs) Handles tlScheme.FocusedNodeChanged
         Try
             ' Focus can move to nothing, for example when the tree is cleared.
             If Me.tlScheme.FocusedNode Is Nothing Then
@@ -197,7 +197,7 @@ Partial Public Class frmMain
     ''' positions in txtDataType, so reordering or inserting types there changes which lengths each
     ''' type gets.
     ''' </summary>
-    Private Sub UpdateDataLengthItems(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateDataLengthItems(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDataType.SelectedIndexChanged
         txtDataLength.Properties.Items.Clear()
         ' Item 0 is always blank. SelectedIndex = 0 therefore leaves the length box empty, and the
         ' listed value is only offered in the drop-down.

@@ -29,7 +29,7 @@ Partial Public Class frmMain
     ''' This handler deletes the selected tree node after a licence check and a confirmation, then
     ''' renumbers the remaining nodes.
     ''' </summary>
-    Private Sub DeleteSelectedTable(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub DeleteSelectedTable(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDeleteColumn.ItemClick
         Try
             ' Any status in this list of five denies the command, and any other status lets it
             ' run. Each command handler repeats the same list, so a status added to or removed
@@ -73,7 +73,7 @@ Partial Public Class frmMain
     ''' This routine sets control availability from whether a project is open, rebuilds the
     ''' project's table list from the tree, updates both counters and sets the window title.
     ''' </summary>
-    Private Sub RefreshTablesAndCaptions(sender As System.Object, e As System.EventArgs)
+    Private Sub RefreshTablesAndCaptions(sender As System.Object, e As System.EventArgs) Handles tmrTimer.Tick
 
         ' An empty SaveTo means no project is open. Both branches toggle the same set of controls,
         ' so a control added to one branch must be added to the other.
@@ -176,7 +176,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ShowVBNetCodesForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowVBNetCodesForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCodesVB.ItemClick
         If Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_6_Destruction_Totale_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_4_Module_Suppression_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_7_Module_Expire Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_5_Destruction_Totale_Impossible Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_1_NON_DEFINI Then
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
@@ -190,7 +190,7 @@ Partial Public Class frmMain
     ''' On load this routine applies the stored skin, shows the licence notices, opens a project
     ''' named on the command line and sets up the log table columns.
     ''' </summary>
-    Private Sub LoadApplicationState(sender As System.Object, e As System.EventArgs)
+    Private Sub LoadApplicationState(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' Skin.settings must exist beside the executable, because ReadAllText throws when the file
         ' is missing. Surrounding whitespace is trimmed before the name is used.
         Dim Selected As String = FileIO.FileSystem.ReadAllText(Application.StartupPath & "\Skin.settings").Trim
@@ -234,7 +234,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub SaveSkinSelection(sender As System.Object, e As DevExpress.XtraBars.Ribbon.GalleryItemClickEventArgs)
+    Private Sub SaveSkinSelection(sender As System.Object, e As DevExpress.XtraBars.Ribbon.GalleryItemClickEventArgs) Handles rgbiSkins.GalleryItemClick
         Dim Selected As String = e.Item.Caption
         ' The file is overwritten, not appended. The gallery caption is stored as-is, and
         ' LoadApplicationState reads it back as the skin name, so captions must be valid skin
@@ -242,7 +242,7 @@ Partial Public Class frmMain
         FileIO.FileSystem.WriteAllText(Application.StartupPath & "\Skin.settings", Selected, False)
     End Sub
 
-    Private Sub SaveSolution(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub SaveSolution(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiReloadObjects.ItemClick
         If Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_6_Destruction_Totale_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_4_Module_Suppression_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_7_Module_Expire Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_5_Destruction_Totale_Impossible Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_1_NON_DEFINI Then
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
@@ -254,7 +254,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ShowModuleForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowModuleForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiHelpModule.ItemClick
         If Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_6_Destruction_Totale_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_4_Module_Suppression_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_7_Module_Expire Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_5_Destruction_Totale_Impossible Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_1_NON_DEFINI Then
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
@@ -263,7 +263,7 @@ Partial Public Class frmMain
         FMDL.ShowDialog()
     End Sub
 
-    Private Sub ShowDatabaseSchemeForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowDatabaseSchemeForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiScheme.ItemClick
         If Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_6_Destruction_Totale_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_4_Module_Suppression_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_7_Module_Expire Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_5_Destruction_Totale_Impossible Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_1_NON_DEFINI Then
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
@@ -272,7 +272,7 @@ Partial Public Class frmMain
         FDBS.ShowDialog()
     End Sub
 
-    Private Sub ShowCreateSqlScriptForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowCreateSqlScriptForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCreateSql.ItemClick
         If Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_6_Destruction_Totale_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_4_Module_Suppression_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_7_Module_Expire Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_5_Destruction_Totale_Impossible Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_1_NON_DEFINI Then
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
@@ -281,7 +281,7 @@ Partial Public Class frmMain
         frmQSL.ShowDialog()
     End Sub
 
-    Private Sub ShowDropSqlForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowDropSqlForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDrop.ItemClick
         If Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_6_Destruction_Totale_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_4_Module_Suppression_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_7_Module_Expire Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_5_Destruction_Totale_Impossible Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_1_NON_DEFINI Then
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
@@ -290,7 +290,7 @@ Partial Public Class frmMain
         fdrops.ShowDialog()
     End Sub
 
-    Private Sub ShowDropAndCreateForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowDropAndCreateForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDropAndCreate.ItemClick
         If Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_6_Destruction_Totale_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_4_Module_Suppression_Du_Module Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_7_Module_Expire Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_5_Destruction_Totale_Impossible Or Licensing.ActiveSession.GetLicense().GetLicType() = LicenseModel.LicenseStatus.O_1_NON_DEFINI Then
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub

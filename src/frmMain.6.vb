@@ -20,7 +20,7 @@ Partial Public Class frmMain
 
 #Region "Specific to product"
 
-    Private Sub ExportSchemeToPdf(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ExportSchemeToPdf(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         If LocalizedText.FeatureFlags.IsSet(120) Then Exit Sub
         ' Any one of these five licence states stops the export before a dialog opens. Or does not
         ' short-circuit, so the status is fetched for every comparison.
@@ -78,7 +78,7 @@ Partial Public Class frmMain
         End With
     End Sub
 
-    Private Sub ConfirmNewProject(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ConfirmNewProject(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
         If LocalizedText.FeatureFlags.IsSet(124) Then Exit Sub
         Dim bResult As Boolean = DevExpress.XtraEditors.XtraMessageBox.Show(LocalizedText.FeatureFlags.GetText(18854), LocalizedText.FeatureFlags.GetText(18940), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes
         If bResult Then
@@ -113,7 +113,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub MoveNodeUp(sender As Object, e As EventArgs)
+    Private Sub MoveNodeUp(sender As Object, e As EventArgs) Handles btnMoveUp.Click
         If LocalizedText.FeatureFlags.IsSet(128) Then Exit Sub
         Try
             ' The index is the node's position among its siblings. At position 0 nothing moves,
@@ -148,7 +148,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub MoveNodeDown(sender As Object, e As EventArgs)
+    Private Sub MoveNodeDown(sender As Object, e As EventArgs) Handles btnMoveDown.Click
         If LocalizedText.FeatureFlags.IsSet(132) Then Exit Sub
         Try
             Dim nodeIndex As Integer = tlScheme.GetNodeIndex(tlScheme.FocusedNode)
@@ -182,7 +182,7 @@ Partial Public Class frmMain
 
 #Region "Actions"
 
-    Private Sub SaveColumnsToProject(sender As Object, e As EventArgs)
+    Private Sub SaveColumnsToProject(sender As Object, e As EventArgs) Handles btnPaste.Click
         ' The copy runs only when flag 136 is set.
         If LocalizedText.FeatureFlags.IsSet(136) Then
             Try
@@ -218,7 +218,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub btnEdit_ItemClick(sender As Object, e As EventArgs)
+    Private Sub btnEdit_ItemClick(sender As Object, e As EventArgs) Handles btnEdit.Click
         If tlScheme.FocusedNode Is Nothing Then
             Exit Sub
         End If
@@ -232,7 +232,7 @@ Partial Public Class frmMain
             EditColumn(bbiEditColumn, Nothing)
         End If
     End Sub
-    Private Sub OpenProjectFolder(ByVal sender2 As Object, ByVal e2 As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub OpenProjectFolder(ByVal sender2 As Object, ByVal e2 As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiProjectPath.ItemClick
         ' A caption equal to the bare prefix means no project path has been set yet.
         If bbiProjectPath.Caption.Trim() = LocalizedText.FeatureFlags.GetText(6326) Then
             XtraMessageBox.Show(LocalizedText.FeatureFlags.GetText(18970), LocalizedText.FeatureFlags.GetText(19030), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -249,17 +249,17 @@ Partial Public Class frmMain
 
 
 #Region "Menu Items"
-    Private Sub BackstageNewProject(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs)
+    Private Sub BackstageNewProject(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs) Handles btnNew.ItemClick
         NewProjectItemClick(bbiNewProject, Nothing)
     End Sub
-    Private Sub BackstageOpenProject(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs)
+    Private Sub BackstageOpenProject(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs) Handles btnOpen.ItemClick
         OpenProjectItemClick(bbiOpen, Nothing)
     End Sub
-    Private Sub ShowAboutDialog(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs)
+    Private Sub ShowAboutDialog(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs) Handles bbiAbout.ItemClick
         Dim frm As New frmAbout
         frm.ShowDialog()
     End Sub
-    Private Sub ConfirmExit(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs)
+    Private Sub ConfirmExit(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.Ribbon.BackstageViewItemEventArgs) Handles btnExit.ItemClick
         If LocalizedText.FeatureFlags.IsSet(140) Then Exit Sub
 
         Dim bResult As Boolean = XtraMessageBox.Show(LocalizedText.FeatureFlags.GetText(18854), LocalizedText.FeatureFlags.GetText(18940), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes
@@ -284,10 +284,10 @@ Partial Public Class frmMain
             End If
         End If
     End Sub
-    Private Sub OpenWebsite(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenWebsite(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
         System.Diagnostics.Process.Start(LocalizedText.FeatureFlags.GetText(19054))
     End Sub
-    Private Sub ShowRegistration(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowRegistration(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
         'Show Registration Dialog
         Dim frm As New frmRegistration
         frm.ShowDialog()
@@ -295,11 +295,11 @@ Partial Public Class frmMain
 
 #End Region
 
-    Private Sub AddColumn(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub AddColumn(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAddColumn.ItemClick
         AddColumn2(bbiAddColumn, Nothing)
     End Sub
 
-    Private Sub ShowTreeContextMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ShowTreeContextMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tlScheme.MouseUp
         ' The right button is tested as a bit, so it still counts when pressed together with
         ' another button. The pointer must also be inside the tree's client area.
         If ((e.Button And Windows.Forms.MouseButtons.Right) <> 0) AndAlso (tlScheme.ClientRectangle.Contains(e.X, e.Y)) Then
@@ -308,7 +308,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub CopySchemeToClipboard(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub CopySchemeToClipboard(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSelectedSchema.ItemClick
         If LocalizedText.FeatureFlags.IsSet(144) Then Exit Sub
         If Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Blocked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Expired Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Tampered Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Invalid Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Unregistered Then
             frmAlert.ShowMessage(LocalizedText.FeatureFlags.GetText(13692))
@@ -344,7 +344,7 @@ Partial Public Class frmMain
         AppContext.AppConfig.ShowAlert(Me, AlertControl1, LocalizedText.FeatureFlags.GetText(19120), LocalizedText.FeatureFlags.GetText(19148))
     End Sub
 
-    Private Sub ImportFromSql(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ImportFromSql(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiImportSQL.ItemClick
         ' This licence check is the only gate here; no feature flag is tested first.
         If Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Blocked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Expired Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Tampered Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Invalid Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Unregistered Then
             frmAlert.ShowMessage(LocalizedText.FeatureFlags.GetText(13692))
@@ -354,7 +354,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ExportScriptToFile(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ExportScriptToFile(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiExportToSQLite.ItemClick
         ' The export runs only when flag 148 is set.
         If LocalizedText.FeatureFlags.IsSet(148) Then
             If Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Blocked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Expired Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Tampered Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Invalid Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Unregistered Then
@@ -374,7 +374,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ShowSelectCommand(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowSelectCommand(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSelect.ItemClick
         If Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Blocked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Expired Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Tampered Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Invalid Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Unregistered Then
             frmAlert.ShowMessage(LocalizedText.FeatureFlags.GetText(13692))
         Else

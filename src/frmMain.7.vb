@@ -16,7 +16,7 @@ Partial Class frmMain
     ''' the tables and columns lists. Any visibility other than Always switches to the scheme view.
     ''' Nothing changes unless flag 152 is enabled.
     ''' </summary>
-    Private Sub ToggleLayoutPanels(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToggleLayoutPanels(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bbiFilter.ItemClick
         If LocalizedText.FeatureFlags.IsEnabled(152) Then
             If LayoutControlItem1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always Then
                 LayoutControlItem1.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Never
@@ -34,7 +34,7 @@ Partial Class frmMain
         End If
     End Sub
 
-    Private Sub RefreshColumnList(ByVal sender As System.Object, ByVal e As DevExpress.XtraTreeList.FocusedNodeChangedEventArgs)
+    Private Sub RefreshColumnList(ByVal sender As System.Object, ByVal e As DevExpress.XtraTreeList.FocusedNodeChangedEventArgs) Handles tlTables.FocusedNodeChanged
         ' With flag 156 enabled, this exits before the clear, so the columns list keeps its old
         ' rows.
         If LocalizedText.FeatureFlags.IsEnabled(156) Then Exit Sub
@@ -61,7 +61,7 @@ Partial Class frmMain
         End Try
     End Sub
 
-    Private Sub SyncSchemeSelection(ByVal sender As System.Object, ByVal e As DevExpress.XtraTreeList.FocusedNodeChangedEventArgs)
+    Private Sub SyncSchemeSelection(ByVal sender As System.Object, ByVal e As DevExpress.XtraTreeList.FocusedNodeChangedEventArgs) Handles tlColumns.FocusedNodeChanged
         Try
             ' Maps the table index and the column index onto the scheme tree's table and child
             ' column node. Any failure leaves the scheme focus unchanged.
@@ -80,7 +80,7 @@ Partial Class frmMain
         SaveColumnsToProject(btnPaste, New System.EventArgs)
     End Sub
 
-    Private Sub UpdateClipboardState(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateClipboardState(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrTimer.Tick
         If LocalizedText.FeatureFlags.IsEnabled(160) Then
             bbiCopy.Enabled = True
             ' Copy stays enabled only when no top-level node is selected. An empty selection
@@ -100,12 +100,12 @@ Partial Class frmMain
         End If
     End Sub
 
-    Private Sub OnFormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub OnFormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         tmrTimer.Stop()
         End
     End Sub
 
-    Private Sub ShowBlockedStateAlert(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowBlockedStateAlert(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem14.ItemClick
         ' Or evaluates every comparison, so GetStatus runs five times. Statuses outside these five
         ' show nothing. The next three handlers repeat this check.
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SQLite Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.OleDb Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Text Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Firebird Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Custom Then
@@ -113,19 +113,19 @@ Partial Class frmMain
         End If
     End Sub
 
-    Private Sub ShowBlockedStateNotice(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowBlockedStateNotice(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem15.ItemClick
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SQLite Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.OleDb Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Text Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Firebird Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Custom Then
             frmAlert.ShowMessage("Operation not supported")
         End If
     End Sub
 
-    Private Sub ShowBlockedStateWarning(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowBlockedStateWarning(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem31.ItemClick
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SQLite Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.OleDb Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Text Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Firebird Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Custom Then
             frmAlert.ShowMessage("Operation not supported")
         End If
     End Sub
 
-    Private Sub ShowBlockedStateBanner(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowBlockedStateBanner(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem32.ItemClick
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SQLite Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.OleDb Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Text Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Firebird Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.Custom Then
             frmAlert.ShowMessage("Operation not supported")
         End If

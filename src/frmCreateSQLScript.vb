@@ -1,0 +1,3 @@
+Public Class frmCreateSQLScript
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmDataBaseScheme
+    Inherits Form
+End Class

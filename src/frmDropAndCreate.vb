@@ -1,0 +1,3 @@
+Public Class frmDropAndCreate
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmDropSQL
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmEditColumn
+    Inherits Form
+End Class

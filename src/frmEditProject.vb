@@ -1,0 +1,3 @@
+Public Class frmEditProject
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmEditTable
+    Inherits Form
+End Class

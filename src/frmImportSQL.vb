@@ -1,0 +1,3 @@
+Public Class frmImportSQL
+    Inherits Form
+End Class

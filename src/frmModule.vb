@@ -1,0 +1,3 @@
+Public Class frmModule
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmNewProject
+    Inherits Form
+End Class

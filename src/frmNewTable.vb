@@ -1,0 +1,5 @@
+Public Class frmNewTable
+    Inherits Form
+
+    Public Property InsertAt As Long = -1
+End Class

@@ -1,0 +1,3 @@
+Public Class frmRegistration
+    Inherits Form
+End Class

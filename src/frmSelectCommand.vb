@@ -1,0 +1,3 @@
+Public Class frmSelectCommand
+    Inherits Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmVBNet
+    Inherits Form
+End Class
