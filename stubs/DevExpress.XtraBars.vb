@@ -445,7 +445,19 @@ Namespace DevExpress.XtraBars.Ribbon
     Public Class BackstageViewItem
         Inherits Component
 
+        Private _caption As String
+        Friend LinkButton As Button
+
         Public Property Caption As String
+            Get
+                Return _caption
+            End Get
+            Set(ByVal value As String)
+                _caption = value
+                If LinkButton IsNot Nothing Then LinkButton.Text = value
+            End Set
+        End Property
+
         Public Property Glyph As Image
         Public Property Name As String
     End Class
@@ -521,6 +533,7 @@ Namespace DevExpress.XtraBars.Ribbon
                 Exit Sub
             End If
             Dim button As New Button With {.Text = item.Caption, .Width = 150}
+            item.LinkButton = button
             AddHandler button.Click, Sub()
                                          If TypeOf item Is BackstageViewTabItem Then
                                              ShowTab(CType(item, BackstageViewTabItem))
