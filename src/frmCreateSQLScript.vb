@@ -1,3 +1,8 @@
 Public Class frmCreateSQLScript
-    Inherits Form
+
+    Public Sub New()
+        InitializeComponent()
+        txtScript.Text = CodeBuilder.CreateScript(AppContext.AppConfig.ProjectInfo.Tables)
+    End Sub
+
 End Class

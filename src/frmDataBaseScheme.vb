@@ -1,3 +1,8 @@
 Public Class frmDataBaseScheme
-    Inherits Form
+
+    Public Sub New()
+        InitializeComponent()
+        txtScript.Text = CodeBuilder.SchemeClasses(AppContext.AppConfig.ProjectInfo.Tables)
+    End Sub
+
 End Class

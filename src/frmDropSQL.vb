@@ -1,3 +1,8 @@
 Public Class frmDropSQL
-    Inherits Form
+
+    Public Sub New()
+        InitializeComponent()
+        txtScript.Text = CodeBuilder.DropScript(AppContext.AppConfig.ProjectInfo.Tables)
+    End Sub
+
 End Class

@@ -1,3 +1,8 @@
 Public Class frmModule
-    Inherits Form
+
+    Public Sub New()
+        InitializeComponent()
+        txtScript.Text = CodeBuilder.HelperModule(AppContext.AppConfig.ProjectInfo.ProjectTitle, AppContext.AppConfig.ProjectInfo.Tables)
+    End Sub
+
 End Class

@@ -1,3 +1,8 @@
 Public Class frmVBNet
-    Inherits Form
+
+    Public Sub New()
+        InitializeComponent()
+        txtScript.Text = CodeBuilder.VbClasses(AppContext.AppConfig.ProjectInfo.Tables)
+    End Sub
+
 End Class

@@ -309,10 +309,11 @@ Namespace DevExpress.XtraBars.Ribbon
     Public Class RibbonPageGroup
         Inherits GroupBox
 
-        Private ReadOnly _panel As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoSize = True, .WrapContents = False}
+        Private ReadOnly _panel As New FlowLayoutPanel With {.Location = New Point(3, 16), .AutoSize = True, .WrapContents = False}
 
         Public Sub New()
             AutoSize = True
+            AutoSizeMode = AutoSizeMode.GrowAndShrink
             Controls.Add(_panel)
             ItemLinks = New BarItemLinkCollection(_panel)
         End Sub
@@ -339,7 +340,7 @@ Namespace DevExpress.XtraBars.Ribbon
     Public Class RibbonPage
         Inherits TabPage
 
-        Private ReadOnly _panel As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .WrapContents = False}
+        Private ReadOnly _panel As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .WrapContents = False, .AutoScroll = True}
 
         Public Sub New()
             Controls.Add(_panel)

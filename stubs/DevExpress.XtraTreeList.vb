@@ -274,6 +274,7 @@ Namespace DevExpress.XtraTreeList
         End Function
 
         Public Sub SetNodeIndex(ByVal node As TreeListNode, ByVal index As Integer)
+            If node Is Nothing Then Exit Sub
             Dim siblings As List(Of TreeListNode) = node.Siblings.List
             siblings.Remove(node)
             siblings.Insert(Math.Max(0, Math.Min(index, siblings.Count)), node)
