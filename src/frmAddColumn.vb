@@ -1,4 +1,9 @@
 Public Class frmAddColumn
+    Inherits frmColumnFields
+
+    Public Sub New()
+        Text = "Add Column"
+    End Sub
 
     ''' <summary>
     ''' The position among the table's columns that the new column takes. -1 (not set) leaves it

@@ -1,7 +1,8 @@
 Public Class frmCreateSQLScript
+    Inherits frmScriptView
 
     Public Sub New()
-        InitializeComponent()
+        Text = "Create script"
         txtScript.Text = CodeBuilder.CreateScript(AppContext.AppConfig.ProjectInfo.Tables)
     End Sub
 

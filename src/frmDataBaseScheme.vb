@@ -1,7 +1,8 @@
 Public Class frmDataBaseScheme
+    Inherits frmScriptView
 
     Public Sub New()
-        InitializeComponent()
+        Text = "Database scheme"
         txtScript.Text = CodeBuilder.SchemeClasses(AppContext.AppConfig.ProjectInfo.Tables)
     End Sub
 

@@ -1,7 +1,8 @@
 Public Class frmDropAndCreate
+    Inherits frmScriptView
 
     Public Sub New()
-        InitializeComponent()
+        Text = "Drop and create script"
         txtScript.Text = CodeBuilder.DropScript(AppContext.AppConfig.ProjectInfo.Tables) & CodeBuilder.CreateScript(AppContext.AppConfig.ProjectInfo.Tables)
     End Sub
 

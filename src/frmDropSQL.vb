@@ -1,7 +1,8 @@
 Public Class frmDropSQL
+    Inherits frmScriptView
 
     Public Sub New()
-        InitializeComponent()
+        Text = "Drop script"
         txtScript.Text = CodeBuilder.DropScript(AppContext.AppConfig.ProjectInfo.Tables)
     End Sub
 

@@ -1,4 +1,9 @@
 Public Class frmEditColumn
+    Inherits frmColumnFields
+
+    Public Sub New()
+        Text = "Edit Column"
+    End Sub
 
     ' The focused column of frmMain.tlScheme.
     Private _columnNode As DevExpress.XtraTreeList.Nodes.TreeListNode

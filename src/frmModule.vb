@@ -1,7 +1,8 @@
 Public Class frmModule
+    Inherits frmScriptView
 
     Public Sub New()
-        InitializeComponent()
+        Text = "Helper module"
         txtScript.Text = CodeBuilder.HelperModule(AppContext.AppConfig.ProjectInfo.ProjectTitle, AppContext.AppConfig.ProjectInfo.Tables)
     End Sub
 

@@ -1,7 +1,8 @@
 Public Class frmVBNet
+    Inherits frmScriptView
 
     Public Sub New()
-        InitializeComponent()
+        Text = "Visual Basic classes"
         txtScript.Text = CodeBuilder.VbClasses(AppContext.AppConfig.ProjectInfo.Tables)
     End Sub
 

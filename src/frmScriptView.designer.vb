@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmDataBaseScheme
+Partial Class frmScriptView
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -60,7 +60,7 @@ Partial Class frmDataBaseScheme
         Me.btnClose.TabIndex = 0
         Me.btnClose.Text = "Close"
         '
-        'frmDataBaseScheme
+        'frmScriptView
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -68,9 +68,9 @@ Partial Class frmDataBaseScheme
         Me.ClientSize = New System.Drawing.Size(640, 460)
         Me.Controls.Add(Me.txtScript)
         Me.Controls.Add(Me.PanelControl1)
-        Me.Name = "frmDataBaseScheme"
+        Me.Name = "frmScriptView"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "Database scheme"
+        Me.Text = "Script"
         CType(Me.txtScript.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelControl1.ResumeLayout(False)

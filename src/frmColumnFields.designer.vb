@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmEditColumn
+Partial Class frmColumnFields
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -155,7 +155,7 @@ Partial Class frmEditColumn
         Me.btnCancel.TabIndex = 9
         Me.btnCancel.Text = "Cancel"
         '
-        'frmEditColumn
+        'frmColumnFields
         '
         Me.AcceptButton = Me.btnOK
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -181,10 +181,10 @@ Partial Class frmEditColumn
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "frmEditColumn"
+        Me.Name = "frmColumnFields"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "Edit Column"
+        Me.Text = "Column"
         CType(Me.chkPrimaryKey.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chkAllowNulls.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
