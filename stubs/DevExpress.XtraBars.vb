@@ -189,7 +189,7 @@ Namespace DevExpress.XtraBars
 
         Public Event GalleryItemClick(ByVal sender As Object, ByVal e As GalleryItemClickEventArgs)
 
-        Public Sub ChooseSkin(ByVal skinName As String)
+        Private Sub ChooseSkin(ByVal skinName As String)
             RaiseEvent GalleryItemClick(Me, New GalleryItemClickEventArgs(New GalleryItem With {.Caption = skinName}))
         End Sub
 

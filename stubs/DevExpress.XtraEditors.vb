@@ -152,10 +152,23 @@ Namespace DevExpress.XtraEditors
     Public Class SimpleButton
         Inherits Button
 
+        Private Shared ReadOnly Tips As New System.Windows.Forms.ToolTip
+
         Public Property ImageLocation As ImageLocation
         Public Property StyleController As Object
-        Public Property ToolTip As String
         Public Property ToolTipTitle As String
+
+        ''' <summary>
+        ''' Shown when the pointer rests on the button.
+        ''' </summary>
+        Public Property ToolTip As String
+            Get
+                Return Tips.GetToolTip(Me)
+            End Get
+            Set(ByVal value As String)
+                Tips.SetToolTip(Me, value)
+            End Set
+        End Property
     End Class
 
     Public Class LabelControl

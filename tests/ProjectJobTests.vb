@@ -208,7 +208,7 @@ Public Class ProjectJobTests
         Dim settings As String = Path.Combine(Application.StartupPath, "Skin.settings")
         Dim saved As String = IO.File.ReadAllText(settings)
         Try
-            Main.rgbiSkins.ChooseSkin("Office 2010 Black")
+            Raise("SaveSkinSelection", New DevExpress.XtraBars.Ribbon.GalleryItemClickEventArgs(New DevExpress.XtraBars.Ribbon.GalleryItem With {.Caption = "Office 2010 Black"}))
             Assert.Equal("Office 2010 Black", IO.File.ReadAllText(settings))
             ' The runner's own arguments stand where a project file would, so the start stops there.
             Try
