@@ -513,7 +513,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property SelectedTab As BackstageViewTabItem
         Public Property SelectedTabIndex As Integer
 
-        Public Sub ShowBackstage()
+        Friend Sub ShowBackstage()
             Visible = True
             BringToFront()
             If SelectedTab IsNot Nothing Then ShowTab(SelectedTab)

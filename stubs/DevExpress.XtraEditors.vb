@@ -13,10 +13,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Class EditorButton
         Public Sub New(ByVal kind As ButtonPredefines)
-            Me.Kind = kind
         End Sub
-
-        Public Property Kind As ButtonPredefines
     End Class
 
 End Namespace

@@ -163,14 +163,6 @@ Namespace DevExpress.XtraTreeList
 
     Public Class FocusedNodeChangedEventArgs
         Inherits EventArgs
-
-        Public Sub New(ByVal oldNode As TreeListNode, ByVal node As TreeListNode)
-            Me.OldNode = oldNode
-            Me.Node = node
-        End Sub
-
-        Public ReadOnly Property OldNode As TreeListNode
-        Public ReadOnly Property Node As TreeListNode
     End Class
 
     Public Class TreeListOptions
@@ -236,7 +228,6 @@ Namespace DevExpress.XtraTreeList
             End Get
             Set(ByVal value As TreeListNode)
                 If value Is _focusedNode Then Exit Property
-                Dim oldNode As TreeListNode = _focusedNode
                 _focusedNode = value
                 If Not (OptionsSelection.MultiSelect AndAlso (Control.ModifierKeys And Keys.Control) = Keys.Control) Then
                     For Each node As TreeListNode In Selection
@@ -249,7 +240,7 @@ Namespace DevExpress.XtraTreeList
                     _view.SelectedNode = value.ViewNode
                     _refreshing = False
                 End If
-                RaiseEvent FocusedNodeChanged(Me, New FocusedNodeChangedEventArgs(oldNode, value))
+                RaiseEvent FocusedNodeChanged(Me, New FocusedNodeChangedEventArgs())
             End Set
         End Property
 
