@@ -159,8 +159,11 @@ Namespace DevExpress.XtraBars
             End Get
             Set(ByVal value As Object)
                 _editValue = value
+                ' A value that is not a number (0 / 0 too) shows as 0, as a progress bar shows it.
+                Dim percent As Double = If(IsNumeric(value), CDbl(value), 0)
+                If Double.IsNaN(percent) Then percent = 0
                 For Each bar As ProgressBar In _bars
-                    bar.Value = Math.Max(0, Math.Min(100, CInt(value)))
+                    bar.Value = CInt(Math.Max(0, Math.Min(100, percent)))
                 Next
             End Set
         End Property

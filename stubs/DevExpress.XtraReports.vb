@@ -46,7 +46,8 @@ Namespace DevExpress.XtraReports.UI
         End Sub
 
         ''' <summary>
-        ''' The report's text, a line each, every cell cut or padded to its column's width.
+        ''' The report's text, a line each, every cell padded to its column's width; a longer value
+        ''' is shown whole and pushes the rest of its line to the right.
         ''' </summary>
         Friend Function Lines() As List(Of String)
             Dim result As New List(Of String) From {_title}
@@ -63,7 +64,7 @@ Namespace DevExpress.XtraReports.UI
 
         Private Shared Function Cell(ByVal text As String, ByVal column As System.Xml.Linq.XElement) As String
             Dim width As Integer = CInt(column.@Width)
-            Return Left(text, width).PadRight(width)
+            Return text.PadRight(width)
         End Function
 
         ''' <summary>

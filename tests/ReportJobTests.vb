@@ -8,13 +8,21 @@ Imports MZEasyDataBaseSchema.Common
 ''' </summary>
 Public Class ReportJobTests
 
+    ' One table, so the handlers' progress is 0 / 0; its column name is longer than the layouts' widths.
+    Private Const LoansProject As String =
+        "<Project Title=""Loans"" SolutionPath=""""><Table Name=""Borrowers"" Description=""Who borrows"" IdentityColumn=""BorrowerID"">" &
+        "<Column ID=""0"" PrimaryKey=""true"" Name=""BorrowerID"" DataType=""int"" DataLength=""4"" AllowNulls=""false"" />" &
+        "<Column ID=""1"" PrimaryKey=""false"" Name=""BorrowerPostalAddressLine"" DataType=""nvarchar"" DataLength=""200"" AllowNulls=""true"" />" &
+        "</Table></Project>"
+
     ''' <summary>
-    ''' The table that PreviewSchemeReport and ExportSchemeToPdf2 build: a row per column of every
-    ''' table in tlScheme.
+    ''' The table that PreviewSchemeReport and ExportSchemeToPdf2 build, moving the progress bar as
+    ''' they do: a row per column of every table in tlScheme.
     ''' </summary>
     Private Shared Function SchemaTable() As DataTable
         Dim dtbPrint As DataTable = NewTable(strColumnName, strValue, strLogic, strUniCode, strIdentity, strIsKeyPrimary, strIsForeignKey, strIsNull, strColumnType, strDefault)
         For i As Integer = 0 To Main.tlScheme.Nodes.Count - 1
+            Main.beiProgressAction.EditValue = i / (Main.tlScheme.Nodes.Count - 1) * 100
             Main.tlScheme.FocusedNode = Main.tlScheme.Nodes(i)
             For Each node As DevExpress.XtraTreeList.Nodes.TreeListNode In Main.tlScheme.FocusedNode.Nodes
                 dtbPrint.Rows.Add(node.GetValue(0), Main.tlScheme.Nodes(i).GetValue(0), Main.tlScheme.Nodes(i).GetValue(7), node.GetValue(3), node.GetValue(1), node.GetValue(4), node.GetValue(5), node.GetValue(6), node.GetValue(7), node.GetValue(8))
@@ -78,6 +86,9 @@ Public Class ReportJobTests
         For Each expected As String In {"Project: Shop", "Related column", "Customers", "FullName", "Orders", "Placed", "Customers.CustomerID"}
             Assert.Contains(expected, text)
         Next
+        OpenProject(LoansProject)
+        rpt.DataSource = SchemaTable()
+        Assert.Contains("BorrowerPostalAddressLine", PreviewText(rpt))
     End Sub
 
     <Fact>
@@ -116,6 +127,12 @@ Public Class ReportJobTests
         For Each expected As String In {"Database schema", "Project: Shop", "Related column", "CustomerID", "FullName", "OrderID", "Placed", "Customers.CustomerID"}
             Assert.Contains(expected, text)
         Next
+        OpenProject(LoansProject)
+        rpt.DataSource = SchemaTable()
+        text = PdfText(rpt)
+        Assert.Contains("BorrowerID", text)
+        Assert.Contains("BorrowerPostalAddressLine", text)
+
     End Sub
 
 End Class
