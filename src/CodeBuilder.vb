@@ -11,6 +11,16 @@ Public Module CodeBuilder
     ' The SQL Server types that take a length; the others are written without one.
     Private ReadOnly SizedTypes As String() = {"binary", "char", "decimal", "nchar", "numeric", "nvarchar", "varbinary", "varchar"}
 
+    Private ReadOnly VbCode As New VBCodeProvider
+
+    ''' <summary>
+    ''' The Visual Basic name for a project, table or column name: each character that an
+    ''' identifier cannot hold is written as _, and a keyword is escaped with brackets.
+    ''' </summary>
+    Private Function VbName(ByVal name As String) As String
+        Return VbCode.CreateEscapedIdentifier(Regex.Replace(name, "\W", "_"))
+    End Function
+
     ''' <summary>
     ''' The class that CopySchemeToClipboard builds for one table: a read-only property per column
     ''' returning its position.
@@ -18,9 +28,9 @@ Public Module CodeBuilder
     Public Function SchemeClass(ByVal table As _Table) As String
         Dim body As New StringBuilder
         For i As Integer = 0 To table.Columns.Count - 1
-            body.Append(String.Format(TemplateStrings.Formats.ReadOnlyProperty, i, table.Columns(i).Name) & vbCrLf & vbCrLf)
+            body.Append(String.Format(TemplateStrings.Formats.ReadOnlyProperty, i, VbName(table.Columns(i).Name)) & vbCrLf & vbCrLf)
         Next
-        Return String.Format(TemplateStrings.Formats.PublicClass, table.Name, body.ToString.Trim)
+        Return String.Format(TemplateStrings.Formats.PublicClass, VbName(table.Name), body.ToString.Trim)
     End Function
 
     Public Function SchemeClasses(ByVal tables As List(Of _Table)) As String
@@ -76,9 +86,9 @@ Public Module CodeBuilder
     Public Function VbClasses(ByVal tables As List(Of _Table)) As String
         Dim code As New StringBuilder
         For Each table As _Table In tables
-            code.Append("Public Class " & table.Name & vbCrLf)
+            code.Append("Public Class " & VbName(table.Name) & vbCrLf)
             For Each col As _Column In table.Columns
-                code.Append("    Public Property " & col.Name & " As " & VbType(col.DataType) & vbCrLf)
+                code.Append("    Public Property " & VbName(col.Name) & " As " & VbType(col.DataType) & vbCrLf)
             Next
             code.Append("End Class" & vbCrLf & vbCrLf)
         Next
@@ -121,9 +131,9 @@ Public Module CodeBuilder
     ''' </summary>
     Public Function HelperModule(ByVal projectTitle As String, ByVal tables As List(Of _Table)) As String
         Dim code As New StringBuilder
-        code.Append("Public Module " & projectTitle & vbCrLf)
+        code.Append("Public Module " & VbName(projectTitle) & vbCrLf)
         For Each table As _Table In tables
-            code.Append("    Public Const " & table.Name & " As String = """ & table.Name & """" & vbCrLf)
+            code.Append("    Public Const " & VbName(table.Name) & " As String = """ & table.Name & """" & vbCrLf)
         Next
         code.Append("End Module" & vbCrLf)
         Return code.ToString
@@ -134,6 +144,7 @@ Public Module CodeBuilder
     ''' </summary>
     Public Function ParseScript(ByVal script As String) As List(Of _Table)
         Dim tables As New List(Of _Table)
+        script = Regex.Replace(script, "--[^\r\n]*", "")
         For Each m As Match In Regex.Matches(script, "CREATE\s+TABLE\s+(?:(?:\[[^\]]+\]|\w+)\s*\.\s*)*(\[[^\]]+\]|\w+)\s*\(", RegexOptions.IgnoreCase)
             Dim table As New _Table With {.Name = m.Groups(1).Value.Trim("["c, "]"c), .Description = "", .IdentityColumn = ""}
             ' The items are the parts between commas outside parentheses, up to the closing one.
@@ -156,7 +167,9 @@ Public Module CodeBuilder
             For Each item As String In items
                 Dim key As Match = Regex.Match(item, "^\s*(?:CONSTRAINT\s+\S+\s+)?PRIMARY\s+KEY[^(]*\(([^)]*)\)", RegexOptions.IgnoreCase)
                 If key.Success Then
-                    keys.AddRange(From k In key.Groups(1).Value.Split(","c) Select k.Trim.Trim("["c, "]"c))
+                    ' Each key is named first, and may be followed by ASC or DESC.
+                    keys.AddRange(From k In key.Groups(1).Value.Split(","c) Select Regex.Match(k, "^\s*(\[[^\]]+\]|\w+)").Value.Trim.Trim("["c, "]"c))
+
                     Continue For
                 End If
                 If Regex.IsMatch(item, "^\s*(CONSTRAINT|FOREIGN|UNIQUE|CHECK|INDEX)\b", RegexOptions.IgnoreCase) Then Continue For

@@ -15,6 +15,13 @@ Public Class CodeJobTests
         "<Column ID=""8"" PrimaryKey=""false"" Name=""Note"" DataType=""ntext"" AllowNulls=""true"" />" &
         "</Table></Project>"
 
+    ' Names that Visual Basic reads as keywords or cannot hold in an identifier.
+    Private Const KeywordsProject As String =
+        "<Project Title=""My Shop"" SolutionPath=""""><Table Name=""Order Items"" IdentityColumn="""">" &
+        "<Column ID=""0"" PrimaryKey=""true"" Name=""Date"" DataType=""datetime"" AllowNulls=""false"" />" &
+        "<Column ID=""1"" PrimaryKey=""false"" Name=""End"" DataType=""int"" AllowNulls=""true"" />" &
+        "</Table></Project>"
+
     <Fact>
     Public Sub CreateScriptShowsATableStatementPerTable()
         OpenProject()
@@ -72,6 +79,21 @@ Public Class CodeJobTests
         Assert.Equal({"Items", "ItemID", ""}, {0, 1, 2}.Select(Function(i) Main.tlTables.Nodes(0).GetValue(i)))
         Assert.Equal("Orders", Main.tlTables.Nodes(2).GetValue(0))
         Assert.Equal(script, New frmCreateSQLScript().txtScript.Text)
+
+        ' The form of SQL Server's own "script table": key columns with ASC, and a comment.
+        import = New frmImportSQL
+        import.txtScript.Text = "CREATE TABLE [dbo].[Parts](" & vbCrLf &
+            "    [PartID] [int] IDENTITY(1,1) NOT NULL, -- the key, as numbered" & vbCrLf &
+            "    [Name] [nvarchar](50) NULL," & vbCrLf &
+            " CONSTRAINT [PK_Parts] PRIMARY KEY CLUSTERED" & vbCrLf & "(" & vbCrLf & "    [PartID] ASC" & vbCrLf &
+            ")WITH (PAD_INDEX = OFF, IGNORE_DUP_KEY = OFF) ON [PRIMARY]" & vbCrLf & ") ON [PRIMARY]"
+        import.Show()
+        import.btnImport.PerformClick()
+        import.Close()
+        Raise("RefreshTablesAndCaptions")
+        Dim parts As _Table = AppContext.AppConfig.ProjectInfo.Tables(3)
+        Assert.Equal({"PartID", "Name"}, parts.Columns.Select(Function(c) c.Name))
+        Assert.Equal({True, False}, parts.Columns.Select(Function(c) c.PrimeryKey))
     End Sub
 
     <Fact>
@@ -99,6 +121,8 @@ Public Class CodeJobTests
     Public Sub VbClassesHaveATypedPropertyPerColumn()
         OpenProject()
         Assert.Contains("Public Class Customers" & vbCrLf & "    Public Property CustomerID As Integer" & vbCrLf & "    Public Property FullName As String" & vbCrLf & "End Class", New frmVBNet().txtScript.Text)
+        OpenProject(KeywordsProject)
+        Assert.Equal("Public Class Order_Items" & vbCrLf & "    Public Property [Date] As Date" & vbCrLf & "    Public Property [End] As Integer" & vbCrLf & "End Class" & vbCrLf & vbCrLf, New frmVBNet().txtScript.Text)
     End Sub
 
     <Fact>
@@ -114,6 +138,8 @@ Public Class CodeJobTests
     Public Sub HelperModuleHoldsAConstantPerTable()
         OpenProject()
         Assert.Equal("Public Module Shop" & vbCrLf & "    Public Const Customers As String = ""Customers""" & vbCrLf & "    Public Const Orders As String = ""Orders""" & vbCrLf & "End Module" & vbCrLf, New frmModule().txtScript.Text)
+        OpenProject(KeywordsProject)
+        Assert.Equal("Public Module My_Shop" & vbCrLf & "    Public Const Order_Items As String = ""Order Items""" & vbCrLf & "End Module" & vbCrLf, New frmModule().txtScript.Text)
     End Sub
 
     <Fact>
@@ -123,6 +149,11 @@ Public Class CodeJobTests
         Assert.StartsWith("Public Class Customers" & vbCrLf & "    Public Shared ReadOnly Property CustomerID() As Integer" & vbCrLf & "        Get" & vbCrLf & "            Return 0", text)
         Assert.Contains("Public Shared ReadOnly Property Placed() As Integer" & vbCrLf & "        Get" & vbCrLf & "            Return 2", text)
         Assert.Equal(2, text.Split({"End Class"}, StringSplitOptions.None).Length - 1)
+        OpenProject(KeywordsProject)
+        text = New frmDataBaseScheme().txtScript.Text
+        Assert.StartsWith("Public Class Order_Items" & vbCrLf & "    Public Shared ReadOnly Property [Date]() As Integer", text)
+        Assert.Contains("Public Shared ReadOnly Property [End]() As Integer", text)
+
     End Sub
 
 End Class
