@@ -169,7 +169,6 @@ Public Module CodeBuilder
                 If key.Success Then
                     ' Each key is named first, and may be followed by ASC or DESC.
                     keys.AddRange(From k In key.Groups(1).Value.Split(","c) Select Regex.Match(k, "^\s*(\[[^\]]+\]|\w+)").Value.Trim.Trim("["c, "]"c))
-
                     Continue For
                 End If
                 If Regex.IsMatch(item, "^\s*(CONSTRAINT|FOREIGN|UNIQUE|CHECK|INDEX)\b", RegexOptions.IgnoreCase) Then Continue For
