@@ -13,7 +13,7 @@ Public Class frmEditTable
         txtTableName.Text = _tableNode.GetValue(0)
         txtTableDescription.Text = _tableNode.GetValue(7)
         For Each col As DevExpress.XtraTreeList.Nodes.TreeListNode In _tableNode.Nodes
-            If CStr(col.GetValue(4)).Contains("int") Then
+            If col.GetDisplayText(4).Contains("int") Then
                 txtIdentityColumn.Properties.Items.Add(col.GetValue(3))
             End If
         Next

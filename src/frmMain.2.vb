@@ -68,6 +68,7 @@ Partial Public Class frmMain
 
         Dim newProjectForm As frmNewProject = New frmNewProject()
         newProjectForm.ShowDialog()
+        newProjectForm.Dispose()
     End Sub
 
     Private Sub OpenProjectItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiOpen.ItemClick
@@ -156,9 +157,8 @@ Partial Public Class frmMain
                 ' Identity candidates are the sibling columns whose type text contains "int". The
                 ' match is case-sensitive, so "INT" is not offered.
                 For Each r As TreeListNode In tlScheme.FocusedNode.Nodes
-                    ' A null type cell throws on ToString. The handler then stops and keeps only
-                    ' the fields filled so far.
-                    If r.GetValue(4).ToString.Contains("int") Then
+                    ' An empty type cell reads as "" and is not offered.
+                    If r.GetDisplayText(4).Contains("int") Then
                         txtIdentityColumn.Properties.Items.Add(r.GetValue(3).ToString)
                     End If
                 Next
@@ -175,7 +175,7 @@ Partial Public Class frmMain
                 txtTableDescription.Text = Me.tlScheme.FocusedNode.ParentNode.GetValue(7)
                 txtIdentityColumn.Properties.Items.Clear()
                 For Each r As TreeListNode In tlScheme.FocusedNode.ParentNode.Nodes
-                    If r.GetValue(4).ToString.Contains("int") Then
+                    If r.GetDisplayText(4).Contains("int") Then
                         txtIdentityColumn.Properties.Items.Add(r.GetValue(3).ToString)
                     End If
                 Next

@@ -285,6 +285,7 @@ Partial Public Class frmMain
         Else
             If tlScheme.FocusedNode Is Nothing Then Exit Sub
             If tlScheme.FocusedNode.Level = 0 Then
+                Dim tableNode As DevExpress.XtraTreeList.Nodes.TreeListNode = tlScheme.FocusedNode
 
                 With New frmAddColumn
                     .InsertAt = 0L
@@ -294,7 +295,7 @@ Partial Public Class frmMain
                 ' This rewrites column 0 of every sibling with its current index, so the order
                 ' numbers stay contiguous after the insert. For example, inserting at 1 among
                 ' three columns yields 0, 1, 2, 3.
-                For Each item As DevExpress.XtraTreeList.Nodes.TreeListNode In tlScheme.FocusedNode.ParentNode.Nodes
+                For Each item As DevExpress.XtraTreeList.Nodes.TreeListNode In tableNode.Nodes
                     item.SetValue(0, tlScheme.GetNodeIndex(item))
                 Next
 

@@ -43,13 +43,14 @@ Partial Public Class frmMain
             ' "select a table" prompt instead.
             If tlScheme.FocusedNode.Level = 1 Then
                 If MsgBox("Are you sure you want to delete this table ?", MsgBoxStyle.Question + vbYesNo, "GARTALIN Easy DataBase Schema") = MsgBoxResult.Yes Then
+                    Dim TableNode As TreeListNode = tlScheme.FocusedNode.ParentNode
                     tlScheme.DeleteSelectedNodes()
 
                     Dim Node As TreeListNode
                     ' After the delete, cell 0 of each remaining sibling is set to its position,
                     ' so the numbers stay contiguous from 0. For example, deleting the middle of
                     ' three nodes leaves two nodes numbered 0 and 1.
-                    For Each Node In tlScheme.FocusedNode.ParentNode.Nodes
+                    For Each Node In TableNode.Nodes
                         Node.SetValue(0, tlScheme.GetNodeIndex(Node))
                     Next
 

@@ -74,7 +74,7 @@ Partial Public Class frmMain
             For i As Integer = 0 To tlScheme.Nodes.Count - 1
                 ' The / operator divides as Double, so there is no integer truncation. With 5
                 ' tables, i = 2 gives 2 / 4 * 100 = 50, and the last table reaches 100.
-                beiProgressAction.EditValue = i / (tlScheme.Nodes.Count - 1) * 100
+                beiProgressAction.EditValue = If(tlScheme.Nodes.Count > 1, i / (tlScheme.Nodes.Count - 1) * 100, 100)
                 ' This lets the form repaint the progress bar while the loop runs on the UI
                 ' thread.
                 Application.DoEvents()
@@ -123,6 +123,7 @@ Partial Public Class frmMain
         If (Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Blocked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Expired Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Revoked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Invalid Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.NotActivated) Then
             frmAlert.ShowMessage(strInValidLicense)
         Else
+            If tlScheme.FocusedNode Is Nothing Then Exit Sub
 
             Dim rpt As New DevExpress.XtraReports.UI.XtraReport
 
@@ -223,7 +224,7 @@ Partial Public Class frmMain
                 For i = 0 To tlScheme.Nodes.Count - 1
                     ' The progress step is the same as in the preview: with 5 tables, i = 2 gives
                     ' 50.
-                    beiProgressAction.EditValue = i / (tlScheme.Nodes.Count - 1) * 100
+                    beiProgressAction.EditValue = If(tlScheme.Nodes.Count > 1, i / (tlScheme.Nodes.Count - 1) * 100, 100)
                     Application.DoEvents()
                     tlScheme.FocusedNode = tlScheme.Nodes(i)
                     rpt.RequestParameters = False
@@ -252,6 +253,7 @@ Partial Public Class frmMain
                 ' The file is written before the prompt, so declining to open it still leaves the
                 ' PDF on disk.
                 rpt.ExportToPdf(SaveFileDialog.FileName)
+                printTool.Dispose()
 
                 If (DevExpress.XtraEditors.XtraMessageBox.Show("Export completed. Do you want to open the file?", "Export", MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes) Then
                     ' This opens the file with whatever program Windows associates with .pdf.
@@ -261,6 +263,7 @@ Partial Public Class frmMain
             End If
 
             SaveFileDialog = Nothing
+            rpt.Dispose()
             beiProgressAction.Visibility = BarItemVisibility.Never
 
         End If

@@ -28,6 +28,7 @@ Partial Public Class frmMain
             frmAlert.ShowMessage(LocalizedText.FeatureFlags.GetText(13692))
             Exit Sub
         End If
+        If tlScheme.FocusedNode Is Nothing Then Exit Sub
 
         Dim sfd As New SaveFileDialog
         With sfd
@@ -73,6 +74,8 @@ Partial Public Class frmMain
 
                 ' The PDF goes to the path chosen in the dialog, not to the suggested name.
                 xreMainReport.ExportToPdf(.FileName)
+                printTool.Dispose()
+                xreMainReport.Dispose()
             End If
 
         End With
@@ -314,6 +317,7 @@ Partial Public Class frmMain
             frmAlert.ShowMessage(LocalizedText.FeatureFlags.GetText(13692))
             Exit Sub
         End If
+        If tlScheme.FocusedNode Is Nothing Then Exit Sub
         Dim lngNodeIndex As Long
         Dim sCurcolHolder As DevExpress.XtraTreeList.Nodes.TreeListNode
         Dim colHolder As DevExpress.XtraTreeList.Nodes.TreeListNode

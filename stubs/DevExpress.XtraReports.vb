@@ -24,6 +24,8 @@ End Namespace
 Namespace DevExpress.XtraReports.UI
 
     Public Class XtraReport
+        Inherits System.ComponentModel.Component
+
         Public Property Name As String
         Public Property DataSource As Object
         Public Property RequestParameters As Boolean = True
@@ -89,6 +91,8 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class ReportPrintTool
+        Inherits System.ComponentModel.Component
+
         Private ReadOnly _report As XtraReport
 
         Public Sub New(ByVal report As XtraReport)

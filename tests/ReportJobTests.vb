@@ -22,7 +22,7 @@ Public Class ReportJobTests
     Private Shared Function SchemaTable() As DataTable
         Dim dtbPrint As DataTable = NewTable(strColumnName, strValue, strLogic, strUniCode, strIdentity, strIsKeyPrimary, strIsForeignKey, strIsNull, strColumnType, strDefault)
         For i As Integer = 0 To Main.tlScheme.Nodes.Count - 1
-            Main.beiProgressAction.EditValue = i / (Main.tlScheme.Nodes.Count - 1) * 100
+            Main.beiProgressAction.EditValue = If(Main.tlScheme.Nodes.Count > 1, i / (Main.tlScheme.Nodes.Count - 1) * 100, 100)
             Main.tlScheme.FocusedNode = Main.tlScheme.Nodes(i)
             For Each node As DevExpress.XtraTreeList.Nodes.TreeListNode In Main.tlScheme.FocusedNode.Nodes
                 dtbPrint.Rows.Add(node.GetValue(0), Main.tlScheme.Nodes(i).GetValue(0), Main.tlScheme.Nodes(i).GetValue(7), node.GetValue(3), node.GetValue(1), node.GetValue(4), node.GetValue(5), node.GetValue(6), node.GetValue(7), node.GetValue(8))

@@ -12,16 +12,23 @@ Public Class TableColumnJobTests
         dialog.Close()
     End Sub
 
-    ' Adds a column as InsertColumn does behind its licence check: the dialog, then the renumbering.
+    ' Adds a column as InsertColumn does behind its licence check: the dialog, then the renumbering
+    ' of the focused table's columns (or of the focused column's siblings). No name cancels the dialog.
     Private Shared Sub InsertColumn(ByVal insertAt As Long, ByVal name As String)
+        Dim tableNode As TreeListNode = Main.tlScheme.FocusedNode
         Dim dialog As New frmAddColumn With {.InsertAt = insertAt}
-        PressOK(dialog, Sub()
-                            dialog.txtColumnName.Text = name
-                            dialog.txtDataType.Text = "int"
-                            dialog.chkPrimaryKey.Checked = True
-                            dialog.txtRelatedColumn.Text = "Customers.CustomerID"
-                        End Sub)
-        For Each item As TreeListNode In Main.tlScheme.FocusedNode.ParentNode.Nodes
+        If name Is Nothing Then
+            dialog.Show()
+            dialog.Close()
+        Else
+            PressOK(dialog, Sub()
+                                dialog.txtColumnName.Text = name
+                                dialog.txtDataType.Text = "int"
+                                dialog.chkPrimaryKey.Checked = True
+                                dialog.txtRelatedColumn.Text = "Customers.CustomerID"
+                            End Sub)
+        End If
+        For Each item As TreeListNode In If(tableNode.Level = 0, tableNode, Main.tlScheme.FocusedNode.ParentNode).Nodes
             item.SetValue(0, Main.tlScheme.GetNodeIndex(item))
         Next
     End Sub
@@ -87,6 +94,8 @@ Public Class TableColumnJobTests
     Public Sub InsertedColumnsTakeTheirPlaceAndSiblingsAreRenumbered()
         Dim file As String = OpenProject()
         Main.tlScheme.FocusedNode = Main.tlScheme.Nodes(1)
+        InsertColumn(0L, Nothing)
+        Assert.Equal(3, Main.tlScheme.Nodes(1).Nodes.Count)
         InsertColumn(0L, "First")
         InsertColumn(Main.tlScheme.GetNodeIndex(Main.tlScheme.Nodes(1).Nodes(3)), "BeforePlaced")
         Assert.Equal("3,True,,BeforePlaced,int,,False,,Customers.CustomerID", Column(Main.tlScheme.FocusedNode))
@@ -113,13 +122,22 @@ Public Class TableColumnJobTests
     <Fact>
     Public Sub DeletedColumnLeavesItsSiblingsRenumbered()
         OpenProject()
-        Main.tlScheme.FocusedNode = Main.tlScheme.Nodes(1).Nodes(1)
         ' As DeleteSelectedTable does behind its licence check, after the Yes.
-        Main.tlScheme.DeleteSelectedNodes()
-        For Each node As TreeListNode In Main.tlScheme.FocusedNode.ParentNode.Nodes
-            node.SetValue(0, Main.tlScheme.GetNodeIndex(node))
-        Next
+        Dim delete = Sub(column As TreeListNode)
+                         Main.tlScheme.FocusedNode = column
+                         Dim tableNode As TreeListNode = Main.tlScheme.FocusedNode.ParentNode
+                         Main.tlScheme.DeleteSelectedNodes()
+                         For Each node As TreeListNode In tableNode.Nodes
+                             node.SetValue(0, Main.tlScheme.GetNodeIndex(node))
+                         Next
+                     End Sub
+        delete(Main.tlScheme.Nodes(1).Nodes(1))
         Assert.Equal({"0OrderID", "1Placed"}, Main.tlScheme.Nodes(1).Nodes.Cast(Of TreeListNode).Select(Function(n) n.GetValue(0) & n.GetValue(3)))
+        ' Deleting a table's last column moves the focus to the table.
+        delete(Main.tlScheme.Nodes(0).Nodes(0))
+        Assert.Equal("0FullName", Main.tlScheme.Nodes(0).Nodes(0).GetValue(0) & Main.tlScheme.Nodes(0).Nodes(0).GetValue(3))
+        delete(Main.tlScheme.Nodes(0).Nodes(0))
+        Assert.Same(Main.tlScheme.Nodes(0), Main.tlScheme.FocusedNode)
     End Sub
 
     <Fact>
