@@ -7,6 +7,11 @@ Partial Class frmMain
     Friend WithEvents btnCopy As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    ''' <summary>
+    ''' This is the Windows Forms timer, not a threading timer. Its Tick event is raised on the UI
+    ''' thread, so a Tick handler can read and update the controls on this form directly, without
+    ''' Invoke.
+    ''' </summary>
     Friend WithEvents tmrTimer As System.Windows.Forms.Timer
     Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem

@@ -23,48 +23,28 @@ Partial Public Class frmMain
     Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
     Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents RibbonStatusBar As DevExpress.XtraBars.Ribbon.RibbonStatusBar
-    Friend WithEvents _skinLookAndFeel As DevExpress.LookAndFeel.DefaultLookAndFeel
-    Friend WithEvents _newProjectButton As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _openButton As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _saveProjectButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents pupSave As DevExpress.XtraBars.PopupMenu
-    Friend WithEvents _saveButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiSaveAsPup As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiInfo As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiNewTable As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents pupNewTable As DevExpress.XtraBars.PopupMenu
-    Friend WithEvents _detailsPageGroup As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Friend WithEvents _tablesPageGroup As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Friend WithEvents _editTableButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiImport As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _deleteTableButton As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _addColumnButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents pupNewColumn As DevExpress.XtraBars.PopupMenu
-    Friend WithEvents _editColumnButton As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _columnsPageGroup As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Friend WithEvents _deleteColumnButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiSortTable As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents RibbonPage4 As DevExpress.XtraBars.Ribbon.RibbonPage
     Friend WithEvents bbiReportAll As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiReportSelected As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _reportPageGroup As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents RibbonPage5 As DevExpress.XtraBars.Ribbon.RibbonPage
-    Friend WithEvents _exportToSqliteButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem14 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem15 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _vbNetPageGroup As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Friend WithEvents _sqlPageGroup As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Friend WithEvents _vbCodesButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiHelpModule As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents pupSQL As DevExpress.XtraBars.PopupMenu
     Friend WithEvents BarButtonItem20 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiDrop As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiDropAndCreate As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiNewTablePup As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _insertTableButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiNewColumnPup As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _insertColumnMenuButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem31 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem32 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnMoveUp As DevExpress.XtraEditors.SimpleButton
@@ -73,14 +53,8 @@ Partial Public Class frmMain
     Friend WithEvents btnDelete As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnEdit As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents btnInsert As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _copyButton As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _progressActionItem As DevExpress.XtraBars.BarEditItem
     Friend WithEvents RepositoryItemProgressBar1 As DevExpress.XtraEditors.Repository.RepositoryItemProgressBar
-    Friend WithEvents _projectPathButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
-    Friend WithEvents _columnGroup As DevExpress.XtraEditors.GroupControl
-    Friend WithEvents _tableGroup As DevExpress.XtraEditors.GroupControl
-    Friend WithEvents _schemeTreeList As DevExpress.XtraTreeList.TreeList
     Friend WithEvents TreeListColumn1 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents TreeListColumn2 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents chkPrimery As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
@@ -92,16 +66,12 @@ Partial Public Class frmMain
     Friend WithEvents TreeListColumn8 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents TreeListColumn9 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents Root As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents _layoutItemOne As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents btnTableApply As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _identityColumnComboBox As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents _tableDescriptionTextEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents _tableNameTextEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents chkNull As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
     Friend WithEvents rgbiSkins As DevExpress.XtraBars.SkinRibbonGalleryBarItem
     Friend WithEvents RibbonPage6 As DevExpress.XtraBars.Ribbon.RibbonPage
@@ -118,32 +88,15 @@ Partial Public Class frmMain
     Friend WithEvents ImageCollection1 As DevExpress.Utils.ImageCollection
     Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents _columnNameTextEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents _dataLengthComboBox As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents _dataTypeComboBox As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents btnColumnApply As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents _columnDescriptionTextEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents _shortcutsPanel As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents _layoutItemFour As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _nullableCheckEdit As DevExpress.XtraEditors.CheckEdit
-    ''' <summary>
-    ''' This is the Windows Forms timer, not a threading timer. Its Tick event is raised on the UI
-    ''' thread, so a Tick handler can read and update the controls on this form directly, without
-    ''' Invoke.
-    ''' </summary>
-    Friend WithEvents _refreshTimer As System.Windows.Forms.Timer
-    Friend WithEvents _detailsButton As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _columnDetailsButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiReloadObjects As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiScheme As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _createSqlButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiImportSQL As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _closeButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BackstageViewControl1 As DevExpress.XtraBars.Ribbon.BackstageViewControl
     Friend WithEvents BackstageViewClientControl1 As DevExpress.XtraBars.Ribbon.BackstageViewClientControl
     Friend WithEvents SimpleButton2 As DevExpress.XtraEditors.SimpleButton
@@ -162,22 +115,15 @@ Partial Public Class frmMain
     Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
-    Friend WithEvents _mainPopupMenu As DevExpress.XtraBars.PopupMenu
     Friend WithEvents bbiSelectedSchema As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _alertControl As DevExpress.XtraBars.Alerter.AlertControl
     Friend WithEvents RepositoryItemMemoEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
-    Friend WithEvents _filterButton As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbiSelect As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents SimpleButton3 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _columnsTreeList As DevExpress.XtraTreeList.TreeList
-    Friend WithEvents _tablesTreeList As DevExpress.XtraTreeList.TreeList
     Friend WithEvents TreeListColumn10 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents TreeListColumn11 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents TreeListColumn12 As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents _layoutItemNine As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents _layoutItemTen As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents TreeListColumn13 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents TreeListColumn14 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
@@ -185,14 +131,6 @@ Partial Public Class frmMain
     Friend WithEvents TreeListColumn16 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents TreeListColumn17 As DevExpress.XtraTreeList.Columns.TreeListColumn
     Friend WithEvents TreeListColumn18 As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents _treeColumnNineteen As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents _checkEditRepository As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
-    Friend WithEvents _treeColumnTwenty As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents _treeColumnTwentyOne As DevExpress.XtraTreeList.Columns.TreeListColumn
-    Friend WithEvents _splitterItem As DevExpress.XtraLayout.SplitterItem
-    Friend WithEvents _copyItem As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _pasteItem As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents _backstageButtonOne As DevExpress.XtraBars.Ribbon.BackstageViewButtonItem
 
     ''' <summary>
     ''' Dim at class level makes these fields Private to frmMain. Their initializers run before the
