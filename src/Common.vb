@@ -3,16 +3,16 @@
 ''' </summary>
 Public Module Common
 
-    Public Const strColumnName As String = "Position"
-    Public Const strValue As String = "TableName"
-    Public Const strLogic As String = "TableDescription"
-    Public Const strUniCode As String = "ColumnName"
-    Public Const strIdentity As String = "PrimaryKey"
-    Public Const strIsKeyPrimary As String = "DataType"
-    Public Const strIsForeignKey As String = "DataLength"
-    Public Const strIsNull As String = "AllowNulls"
-    Public Const strColumnType As String = "Description"
-    Public Const strDefault As String = "RelatedColumn"
+    Public Const strPosition As String = "Position"
+    Public Const strTableName As String = "TableName"
+    Public Const strTableDescription As String = "TableDescription"
+    Public Const strColumnName As String = "ColumnName"
+    Public Const strPrimaryKey As String = "PrimaryKey"
+    Public Const strDataType As String = "DataType"
+    Public Const strDataLength As String = "DataLength"
+    Public Const strAllowNulls As String = "AllowNulls"
+    Public Const strDescription As String = "Description"
+    Public Const strRelatedColumn As String = "RelatedColumn"
 
     Public Const strSystemString As String = "System.String"
     Public Const strSystemBoolean As String = "System.Boolean"

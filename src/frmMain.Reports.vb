@@ -47,17 +47,17 @@ Partial Public Class frmMain
 
             Dim dtbPrint As New DataTable
 
-            dtbPrint.Columns.Add(strColumnName, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strPosition, System.Type.GetType(strSystemString))
 
-            dtbPrint.Columns.Add(strValue, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strLogic, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strUniCode, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIdentity, System.Type.GetType(strSystemBoolean))
-            dtbPrint.Columns.Add(strIsKeyPrimary, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIsForeignKey, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIsNull, System.Type.GetType(strSystemBoolean))
-            dtbPrint.Columns.Add(strColumnType, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strDefault, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strTableName, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strTableDescription, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strColumnName, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strPrimaryKey, System.Type.GetType(strSystemBoolean))
+            dtbPrint.Columns.Add(strDataType, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strDataLength, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strAllowNulls, System.Type.GetType(strSystemBoolean))
+            dtbPrint.Columns.Add(strDescription, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strRelatedColumn, System.Type.GetType(strSystemString))
 
             beiProgressAction.EditValue = 0
 
@@ -87,9 +87,9 @@ Partial Public Class frmMain
                     Dim node As TreeListNode = tlScheme.FocusedNode.Nodes(j)
 
                     ' Rows.Add fills columns by position, so this order must match the columns
-                    ' added above. The table's values 0 and 7 go under strValue and strLogic. The
-                    ' column's values 1 and 6 land in the Boolean columns strIdentity and
-                    ' strIsNull.
+                    ' added above. The table's values 0 and 7 go under strTableName and
+                    ' strTableDescription. The column's values 1 and 6 land in the Boolean columns
+                    ' strPrimaryKey and strAllowNulls.
                     dtbPrint.Rows.Add(node.GetValue(0), tlScheme.Nodes(i).GetValue(0), tlScheme.Nodes(i).GetValue(7), node.GetValue(3), node.GetValue(1), node.GetValue(4), node.GetValue(5), node.GetValue(6), node.GetValue(7), node.GetValue(8))
 
                 Next
@@ -142,14 +142,14 @@ Partial Public Class frmMain
 
 
 
+            dtbPrint.Columns.Add(strPosition, System.Type.GetType(strSystemString))
             dtbPrint.Columns.Add(strColumnName, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strUniCode, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIdentity, System.Type.GetType(strSystemBoolean))
-            dtbPrint.Columns.Add(strIsKeyPrimary, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIsForeignKey, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIsNull, System.Type.GetType(strSystemBoolean))
-            dtbPrint.Columns.Add(strColumnType, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strDefault, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strPrimaryKey, System.Type.GetType(strSystemBoolean))
+            dtbPrint.Columns.Add(strDataType, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strDataLength, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strAllowNulls, System.Type.GetType(strSystemBoolean))
+            dtbPrint.Columns.Add(strDescription, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strRelatedColumn, System.Type.GetType(strSystemString))
 
             For j As Integer = 0 To tlScheme.FocusedNode.Nodes.Count - 1
                 Dim node As TreeListNode = tlScheme.FocusedNode.Nodes(j)
@@ -184,17 +184,17 @@ Partial Public Class frmMain
 
             Dim dtbPrint As New DataTable
 
-            dtbPrint.Columns.Add(strColumnName, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strPosition, System.Type.GetType(strSystemString))
 
-            dtbPrint.Columns.Add(strValue, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strLogic, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strUniCode, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIdentity, System.Type.GetType(strSystemBoolean))
-            dtbPrint.Columns.Add(strIsKeyPrimary, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIsForeignKey, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strIsNull, System.Type.GetType(strSystemBoolean))
-            dtbPrint.Columns.Add(strColumnType, System.Type.GetType(strSystemString))
-            dtbPrint.Columns.Add(strDefault, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strTableName, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strTableDescription, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strColumnName, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strPrimaryKey, System.Type.GetType(strSystemBoolean))
+            dtbPrint.Columns.Add(strDataType, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strDataLength, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strAllowNulls, System.Type.GetType(strSystemBoolean))
+            dtbPrint.Columns.Add(strDescription, System.Type.GetType(strSystemString))
+            dtbPrint.Columns.Add(strRelatedColumn, System.Type.GetType(strSystemString))
 
             beiProgressAction.EditValue = 0
 

@@ -20,7 +20,7 @@ Public Class ReportJobTests
     ''' they do: a row per column of every table in tlScheme.
     ''' </summary>
     Private Shared Function SchemaTable() As DataTable
-        Dim dtbPrint As DataTable = NewTable(strColumnName, strValue, strLogic, strUniCode, strIdentity, strIsKeyPrimary, strIsForeignKey, strIsNull, strColumnType, strDefault)
+        Dim dtbPrint As DataTable = NewTable(strPosition, strTableName, strTableDescription, strColumnName, strPrimaryKey, strDataType, strDataLength, strAllowNulls, strDescription, strRelatedColumn)
         For i As Integer = 0 To Main.tlScheme.Nodes.Count - 1
             Main.beiProgressAction.EditValue = If(Main.tlScheme.Nodes.Count > 1, i / (Main.tlScheme.Nodes.Count - 1) * 100, 100)
             Main.tlScheme.FocusedNode = Main.tlScheme.Nodes(i)
@@ -34,7 +34,7 @@ Public Class ReportJobTests
     Private Shared Function NewTable(ByVal ParamArray names As String()) As DataTable
         Dim dtbPrint As New DataTable
         For Each name As String In names
-            dtbPrint.Columns.Add(name, System.Type.GetType(If(name = strIdentity OrElse name = strIsNull, strSystemBoolean, strSystemString)))
+            dtbPrint.Columns.Add(name, System.Type.GetType(If(name = strPrimaryKey OrElse name = strAllowNulls, strSystemBoolean, strSystemString)))
         Next
         Return dtbPrint
     End Function
@@ -100,7 +100,7 @@ Public Class ReportJobTests
         rpt.Parameters(0).Value = Main.tlScheme.FocusedNode.GetValue(0)
         rpt.Parameters(1).Value = Main.tlScheme.FocusedNode.GetValue(7)
         rpt.RequestParameters = False
-        Dim dtbPrint As DataTable = NewTable(strColumnName, strUniCode, strIdentity, strIsKeyPrimary, strIsForeignKey, strIsNull, strColumnType, strDefault)
+        Dim dtbPrint As DataTable = NewTable(strPosition, strColumnName, strPrimaryKey, strDataType, strDataLength, strAllowNulls, strDescription, strRelatedColumn)
         For Each node As DevExpress.XtraTreeList.Nodes.TreeListNode In Main.tlScheme.FocusedNode.Nodes
             dtbPrint.Rows.Add(node.GetValue(0), node.GetValue(3), node.GetValue(1), node.GetValue(4), node.GetValue(5), node.GetValue(6), node.GetValue(7), node.GetValue(8))
         Next
