@@ -20,7 +20,7 @@ Partial Public Class frmMain
 
 #Region "Specific to product"
 
-    Private Sub ExportSchemeToPdf(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
+    Private Sub ExportTableToPdf(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         If LocalizedText.FeatureFlags.IsSet(120) Then Exit Sub
         ' Any one of these five licence states stops the export before a dialog opens. Or does not
         ' short-circuit, so the status is fetched for every comparison.
@@ -81,7 +81,7 @@ Partial Public Class frmMain
         End With
     End Sub
 
-    Private Sub ConfirmNewProject(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
+    Private Sub ConfirmCloseProject(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiClose.ItemClick
         If LocalizedText.FeatureFlags.IsSet(124) Then Exit Sub
         Dim bResult As Boolean = DevExpress.XtraEditors.XtraMessageBox.Show(LocalizedText.FeatureFlags.GetText(18854), LocalizedText.FeatureFlags.GetText(18940), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes
         If bResult Then
@@ -185,7 +185,7 @@ Partial Public Class frmMain
 
 #Region "Actions"
 
-    Private Sub SaveColumnsToProject(sender As Object, e As EventArgs) Handles btnPaste.Click
+    Private Sub PasteColumns(sender As Object, e As EventArgs) Handles btnPaste.Click
         ' The copy runs only when flag 136 is set.
         If LocalizedText.FeatureFlags.IsSet(136) Then
             Try
@@ -268,7 +268,7 @@ Partial Public Class frmMain
         Dim bResult As Boolean = XtraMessageBox.Show(LocalizedText.FeatureFlags.GetText(18854), LocalizedText.FeatureFlags.GetText(18940), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes
 
         If bResult Then
-            ' As in ConfirmNewProject, an unmodified project closes without a save prompt.
+            ' As in ConfirmCloseProject, an unmodified project closes without a save prompt.
             Dim bDialogResult As System.Windows.Forms.DialogResult = DialogResult.No
 
             If AppContext.AppConfig.ProjectInfo.CheckProjectState() Then
@@ -299,7 +299,7 @@ Partial Public Class frmMain
 #End Region
 
     Private Sub AddColumn(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiAddColumn.ItemClick
-        AddColumn2(bbiAddColumn, Nothing)
+        AddColumnFromMenu(bbiAddColumn, Nothing)
     End Sub
 
     Private Sub ShowTreeContextMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tlScheme.MouseUp

@@ -82,7 +82,7 @@ Partial Class frmMain
     End Sub
 
     Private Sub OnPasteItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiPaste.ItemClick
-        SaveColumnsToProject(btnPaste, New System.EventArgs)
+        PasteColumns(btnPaste, New System.EventArgs)
     End Sub
 
     Private Sub UpdateClipboardState(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrTimer.Tick

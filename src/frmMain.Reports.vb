@@ -119,7 +119,7 @@ Partial Public Class frmMain
     ''' The focused node is treated as a table: its values 0 and 7 feed the report parameters and
     ''' its children are read as columns.
     ''' </summary>
-    Private Sub btnPrintStructureDB_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiReportSelected.ItemClick
+    Private Sub PreviewTableReport(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiReportSelected.ItemClick
         If (Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Blocked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Expired Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Revoked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Invalid Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.NotActivated) Then
             frmAlert.ShowMessage(strInValidLicense)
         Else
@@ -175,7 +175,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ExportSchemeToPdf2(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
+    Private Sub ExportAllTablesToPdf(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
         If (Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Blocked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Expired Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Revoked Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.Invalid Or Licensing.ActiveSession.GetLicense().GetStatus() = LicenseModel.LicenseStatus.NotActivated) Then
             frmAlert.ShowMessage(strInValidLicense)
         Else

@@ -29,7 +29,7 @@ Partial Public Class frmMain
     ''' This handler deletes the selected tree node after a licence check and a confirmation, then
     ''' renumbers the remaining nodes.
     ''' </summary>
-    Private Sub DeleteSelectedTable(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDeleteColumn.ItemClick
+    Private Sub DeleteColumn(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDeleteColumn.ItemClick
         Try
             ' Any status in this list of five denies the command, and any other status lets it
             ' run. Each command handler repeats the same list, so a status added to or removed

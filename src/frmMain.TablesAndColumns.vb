@@ -195,7 +195,7 @@ Partial Public Class frmMain
             If tlScheme.FocusedNode.Level = 0 Then
                 DeleteTable(bbiDeleteTable, Nothing)
             Else
-                DeleteSelectedTable(bbiDeleteColumn, Nothing)
+                DeleteColumn(bbiDeleteColumn, Nothing)
             End If
         Catch ex As Exception
 
@@ -219,7 +219,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' This opens the add dialog only when a node is focused. It passes no insert position.
     ''' </summary>
-    Private Sub AddColumn2(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewColumnPup.ItemClick
+    Private Sub AddColumnFromMenu(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewColumnPup.ItemClick
         If LocalizedText.FeatureFlags.IsSet(72) = False Then Exit Sub
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
             frmAlert.ShowMessage("امکان می‌دهد فیلد جدیدی اضافه کنید وجود ندارد")

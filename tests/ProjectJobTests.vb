@@ -120,7 +120,7 @@ Public Class ProjectJobTests
         Dim file As String = OpenProject()
         Main.tlScheme.Nodes(0).SetValue(0, "Clients")
         AnswerNextDialog(DialogResult.Yes, Sub(f) AnswerNextDialog(DialogResult.Yes))
-        Raise("ConfirmNewProject", New DevExpress.XtraBars.ItemClickEventArgs(Main.bbiClose))
+        Raise("ConfirmCloseProject", New DevExpress.XtraBars.ItemClickEventArgs(Main.bbiClose))
         Assert.Equal("", AppContext.AppConfig.ProjectInfo.SaveTo)
         Assert.Equal(0, Main.tlScheme.Nodes.Count + Main.tlTables.Nodes.Count)
         Assert.Equal("Clients", New clsProject(file).Tables(0).Name)

@@ -16,7 +16,7 @@ Public Class ReportJobTests
         "</Table></Project>"
 
     ''' <summary>
-    ''' The table that PreviewSchemeReport and ExportSchemeToPdf2 build, moving the progress bar as
+    ''' The table that PreviewSchemeReport and ExportAllTablesToPdf build, moving the progress bar as
     ''' they do: a row per column of every table in tlScheme.
     ''' </summary>
     Private Shared Function SchemaTable() As DataTable

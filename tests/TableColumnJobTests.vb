@@ -122,7 +122,7 @@ Public Class TableColumnJobTests
     <Fact>
     Public Sub DeletedColumnLeavesItsSiblingsRenumbered()
         OpenProject()
-        ' As DeleteSelectedTable does behind its licence check, after the Yes.
+        ' As DeleteColumn does behind its licence check, after the Yes.
         Dim delete = Sub(column As TreeListNode)
                          Main.tlScheme.FocusedNode = column
                          Dim tableNode As TreeListNode = Main.tlScheme.FocusedNode.ParentNode
