@@ -235,7 +235,7 @@ Partial Public Class frmMain
             EditColumn(bbiEditColumn, Nothing)
         End If
     End Sub
-    Private Sub OpenProjectFolder(ByVal sender2 As Object, ByVal e2 As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiProjectPath.ItemClick
+    Private Sub OpenProjectFolder(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiProjectPath.ItemClick
         ' A caption equal to the bare prefix means no project path has been set yet.
         If bbiProjectPath.Caption.Trim() = LocalizedText.FeatureFlags.GetText(6326) Then
             XtraMessageBox.Show(LocalizedText.FeatureFlags.GetText(18970), LocalizedText.FeatureFlags.GetText(19030), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -18,7 +18,7 @@ Partial Public Class frmMain
     ''' Table edits go through only while feature flag 52 is set. A table is a level-0 node; from a
     ''' level-1 column node the same values are written to its parent table.
     ''' </summary>
-    Private Sub ApplyTableEdits(ByVal e As Object, ByVal n As EventArgs) Handles btnTableApply.Click
+    Private Sub ApplyTableEdits(ByVal sender As Object, ByVal e As EventArgs) Handles btnTableApply.Click
         If LocalizedText.FeatureFlags.IsSet(52) = False Then Exit Sub
         If tlScheme.FocusedNode Is Nothing Then Exit Sub
         If tlScheme.FocusedNode.Level = 0 Then
@@ -63,7 +63,7 @@ Partial Public Class frmMain
     ''' This returns when flag 56 is set, which is the opposite test to ApplyTableEdits. Only
     ''' level-1 column nodes accept the edit.
     ''' </summary>
-    Private Sub ApplyColumnEdits(ByVal e As Object, ByVal n As EventArgs) Handles btnColumnApply.Click
+    Private Sub ApplyColumnEdits(ByVal sender As Object, ByVal e As EventArgs) Handles btnColumnApply.Click
 
         If LocalizedText.FeatureFlags.IsSet(56) Then
             Exit Sub
@@ -101,7 +101,7 @@ Partial Public Class frmMain
     ''' This needs no focused node. Any of the five listed license statuses refuses the dialog;
     ''' every other status opens it.
     ''' </summary>
-    Private Sub OpenNewTableDialog(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewTable.ItemClick
+    Private Sub OpenNewTableDialog(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewTable.ItemClick
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
             frmAlert.ShowMessage("امکان می‌دهد فیلد جدیدی اضافه کنید وجود ندارد")
         Else
@@ -113,7 +113,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' This follows the same rules as OpenNewTableDialog for the menu entry.
     ''' </summary>
-    Private Sub OpenNewTableFromMenu(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewTablePup.ItemClick
+    Private Sub OpenNewTableFromMenu(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewTablePup.ItemClick
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
             frmAlert.ShowMessage("امکان می‌دهد فیلد جدیدی اضافه کنید وجود ندارد")
         Else
@@ -126,7 +126,7 @@ Partial Public Class frmMain
     ''' This runs only while flag 60 is set. The new table goes at the focused node's position among
     ''' its siblings.
     ''' </summary>
-    Private Sub InsertTable(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiInsertTable.ItemClick
+    Private Sub InsertTable(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiInsertTable.ItemClick
 
         If LocalizedText.FeatureFlags.IsSet(60) = False Then
             Exit Sub
@@ -148,7 +148,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' This needs flag 64 and a focused node before the dialog opens.
     ''' </summary>
-    Private Sub EditTable(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiEditTable.ItemClick
+    Private Sub EditTable(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiEditTable.ItemClick
         If LocalizedText.FeatureFlags.IsSet(64) = False Then Exit Sub
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
             frmAlert.ShowMessage("امکان می‌دهد فیلد جدیدی اضافه کنید وجود ندارد")
@@ -162,7 +162,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Only a table node (level 0) can be deleted, and only after a Yes answer.
     ''' </summary>
-    Private Sub DeleteTable(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDeleteTable.ItemClick
+    Private Sub DeleteTable(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDeleteTable.ItemClick
         If LocalizedText.FeatureFlags.IsSet(68) = False Then Exit Sub
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
             frmAlert.ShowMessage("امکان می‌دهد فیلد جدیدی اضافه کنید وجود ندارد")
@@ -190,7 +190,7 @@ Partial Public Class frmMain
     ''' Any exception is swallowed, including the one raised when nothing is focused. Nothing is
     ''' passed as the click args, so the target handlers must not read them.
     ''' </summary>
-    Private Sub DeleteSelectedItem(ByVal e As Object, ByVal n As EventArgs) Handles btnDelete.Click
+    Private Sub DeleteSelectedItem(ByVal sender As Object, ByVal e As EventArgs) Handles btnDelete.Click
         Try
             If tlScheme.FocusedNode.Level = 0 Then
                 DeleteTable(bbiDeleteTable, Nothing)
@@ -205,7 +205,7 @@ Partial Public Class frmMain
     ''' This dispatches on level the same way as DeleteSelectedItem: a table inserts a table, a
     ''' column inserts a column. Errors are swallowed.
     ''' </summary>
-    Private Sub InsertSelectedItem(ByVal e As Object, ByVal n As EventArgs) Handles btnInsert.Click
+    Private Sub InsertSelectedItem(ByVal sender As Object, ByVal e As EventArgs) Handles btnInsert.Click
         Try
             If tlScheme.FocusedNode.Level = 0 Then
                 InsertTable(bbiInsertTable, Nothing)
@@ -219,7 +219,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' This opens the add dialog only when a node is focused. It passes no insert position.
     ''' </summary>
-    Private Sub AddColumnFromMenu(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewColumnPup.ItemClick
+    Private Sub AddColumnFromMenu(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiNewColumnPup.ItemClick
         If LocalizedText.FeatureFlags.IsSet(72) = False Then Exit Sub
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
             frmAlert.ShowMessage("امکان می‌دهد فیلد جدیدی اضافه کنید وجود ندارد")
@@ -235,7 +235,7 @@ Partial Public Class frmMain
     ''' This returns when flag 76 is set. The solution is reloaded only if a path is set once the
     ''' dialog closes.
     ''' </summary>
-    Private Sub EditProject(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiInfo.ItemClick
+    Private Sub EditProject(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiInfo.ItemClick
 
         If LocalizedText.FeatureFlags.IsSet(76) Then Exit Sub
 
@@ -254,7 +254,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Saving is refused for the same five license statuses as editing.
     ''' </summary>
-    Private Sub SaveProjectAs(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSaveAsPup.ItemClick
+    Private Sub SaveProjectAs(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSaveAsPup.ItemClick
 
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
             frmAlert.ShowMessage("امکان می‌دهد فیلد جدیدی اضافه کنید وجود ندارد")
@@ -263,7 +263,7 @@ Partial Public Class frmMain
         End If
 
     End Sub
-    Private Sub SaveProject(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSavePup.ItemClick
+    Private Sub SaveProject(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiSavePup.ItemClick
 
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
             frmAlert.ShowMessage("امکان می‌دهد فیلد جدیدی اضافه کنید وجود ندارد")
@@ -276,7 +276,7 @@ Partial Public Class frmMain
     ''' This returns when flag 80 is set. With a table focused, the new column goes first (position
     ''' 0). With a column focused, it takes that column's position.
     ''' </summary>
-    Private Sub InsertColumn(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiInsertColumnPup.ItemClick
+    Private Sub InsertColumn(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiInsertColumnPup.ItemClick
 
         If LocalizedText.FeatureFlags.IsSet(80) Then Exit Sub
 
@@ -319,7 +319,7 @@ Partial Public Class frmMain
     ''' This rebuilds _columnList from the selected siblings of the focused node, in tree order.
     ''' Unselected rows are skipped. The method returns when flag 84 is set.
     ''' </summary>
-    Private Sub LoadColumnsFromTree(ByVal e As Object, ByVal n As EventArgs) Handles btnCopy.Click
+    Private Sub LoadColumnsFromTree(ByVal sender As Object, ByVal e As EventArgs) Handles btnCopy.Click
 
         If LocalizedText.FeatureFlags.IsSet(84) Then Exit Sub
 
@@ -359,7 +359,7 @@ Partial Public Class frmMain
     ''' This returns when flag 88 is set. Only a focused column node (level 1) opens the editor; a
     ''' table node gets a warning.
     ''' </summary>
-    Private Sub EditColumn(ByVal e As Object, ByVal n As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiEditColumn.ItemClick
+    Private Sub EditColumn(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiEditColumn.ItemClick
 
         If LocalizedText.FeatureFlags.IsSet(88) Then Exit Sub
         If Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2005 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2008_Express Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServer2012 Or Licensing.ActiveSession.GetCurrent().GetStatus() = LicenseModel.LicenseStatus.SqlServerCE40 Then
