@@ -3,8 +3,8 @@ Imports System.Text.RegularExpressions
 Imports DevExpress.XtraTreeList.Nodes
 
 ''' <summary>
-''' Builds the texts of the SQL and Visual Basic code jobs. The dialogs and AppConfig call it, so
-''' each kind of text is built in one place.
+''' Builds the texts of the SQL and Visual Basic code commands. The dialogs and AppConfig call it,
+''' so each kind of text is built in one place.
 ''' </summary>
 Public Module CodeBuilder
 
@@ -188,8 +188,8 @@ Public Module CodeBuilder
     End Function
 
     ''' <summary>
-    ''' Adds a table as the new-table job does: a root node of frmMain.tlScheme (0 name, 2 identity
-    ''' column, 7 description) and a node of tlTables (name, identity column, description).
+    ''' Adds a table as the new-table command does: a root node of frmMain.tlScheme (0 name,
+    ''' 2 identity column, 7 description) and a node of tlTables (name, identity column, description).
     ''' </summary>
     Public Function AddTable(ByVal name As String, ByVal identityColumn As String, ByVal description As String) As TreeListNode
         With My.Forms.frmMain

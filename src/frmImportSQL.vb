@@ -11,7 +11,7 @@ Public Class frmImportSQL
 
     ''' <summary>
     ''' Adds each table of the script's CREATE TABLE statements, then its columns under it as the
-    ''' add-column job does. A script with none adds nothing and says so.
+    ''' add-column command does. A script with none adds nothing and says so.
     ''' </summary>
     Private Sub ImportScript(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
         Dim tables As List(Of _Table) = CodeBuilder.ParseScript(txtScript.Text)
