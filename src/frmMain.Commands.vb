@@ -193,9 +193,8 @@ Partial Public Class frmMain
                 ' still gets focus.
                 If _columnList.Count > 0 Then
 
-                    For Each selColumn As _Column In _columnList
+                    For Each column As _Column In _columnList
                         'Check if column name exists in table
-                        Dim column As _Column = selColumn
                         Dim bColExists As Boolean = False
 
                         ' A column is skipped when its name matches the display text in column 3
@@ -318,33 +317,31 @@ Partial Public Class frmMain
             Exit Sub
         End If
         If tlScheme.FocusedNode Is Nothing Then Exit Sub
-        Dim lngNodeIndex As Long
-        Dim sCurcolHolder As DevExpress.XtraTreeList.Nodes.TreeListNode
-        Dim colHolder As DevExpress.XtraTreeList.Nodes.TreeListNode
+        Dim columnNode As DevExpress.XtraTreeList.Nodes.TreeListNode
+        Dim tableNode As DevExpress.XtraTreeList.Nodes.TreeListNode
         ' The copy always uses the table, whether the table itself or one of its columns is
         ' focused.
         If tlScheme.FocusedNode.Level = 0 Then
-            colHolder = tlScheme.FocusedNode
+            tableNode = tlScheme.FocusedNode
         Else
-            colHolder = tlScheme.FocusedNode.ParentNode
+            tableNode = tlScheme.FocusedNode.ParentNode
         End If
-        Dim sCurrenTextHolder As New System.Text.StringBuilder
-        Dim sOuterTextHolder As New System.Text.StringBuilder
-        lngNodeIndex = tlScheme.GetNodeIndex(tlScheme.FocusedNode)
-        For i As Integer = 0 To colHolder.Nodes.Count - 1
-            sCurcolHolder = colHolder.Nodes(i)
+        Dim sColumnsText As New System.Text.StringBuilder
+        Dim sClassText As New System.Text.StringBuilder
+        For i As Integer = 0 To tableNode.Nodes.Count - 1
+            columnNode = tableNode.Nodes(i)
             ' Each column adds a line built from its formatted position and its column 3 value,
             ' followed by a blank line.
-            sCurrenTextHolder.AppendLine(String.Format(TemplateStrings.Formats.ReadOnlyProperty, Format(i, LocalizedText.FeatureFlags.GetText(19104)), sCurcolHolder.GetValue(3)))
-            sCurrenTextHolder.AppendLine()
+            sColumnsText.AppendLine(String.Format(TemplateStrings.Formats.ReadOnlyProperty, Format(i, LocalizedText.FeatureFlags.GetText(19104)), columnNode.GetValue(3)))
+            sColumnsText.AppendLine()
         Next
         ' Trim drops the trailing blank line left by the last column.
-        Dim selText As String = sCurrenTextHolder.ToString.Trim
+        Dim selText As String = sColumnsText.ToString.Trim
         ' The table name from column 0 goes into the outer template. The same fixed text is placed
         ' before and after the column block.
-        sOuterTextHolder.AppendLine(String.Format(TemplateStrings.Formats.PublicClass, colHolder.GetValue(0), LocalizedText.FeatureFlags.GetText(19112) & selText & LocalizedText.FeatureFlags.GetText(19112)))
-        sOuterTextHolder.AppendLine()
-        Clipboard.SetText(sOuterTextHolder.ToString())
+        sClassText.AppendLine(String.Format(TemplateStrings.Formats.PublicClass, tableNode.GetValue(0), LocalizedText.FeatureFlags.GetText(19112) & selText & LocalizedText.FeatureFlags.GetText(19112)))
+        sClassText.AppendLine()
+        Clipboard.SetText(sClassText.ToString())
         AppContext.AppConfig.ShowAlert(Me, AlertControl1, LocalizedText.FeatureFlags.GetText(19120), LocalizedText.FeatureFlags.GetText(19148))
     End Sub
 

@@ -41,8 +41,6 @@ Partial Public Class frmMain
             frmAlert.ShowMessage(strInValidLicense)
         Else
 
-            Dim SaveDialog As New SaveFileDialog
-
             Dim rpt As DevExpress.XtraReports.UI.XtraReport
 
             Dim dtbPrint As New DataTable
@@ -209,16 +207,13 @@ Partial Public Class frmMain
             ' whether or not the dialog is confirmed.
             beiProgressAction.Visibility = BarItemVisibility.Always
 
-            Dim SaveFileDialog As SaveFileDialog = SaveDialog
-
-
-            SaveFileDialog.Filter = "PDF (*.pdf)|*.pdf"
-            SaveFileDialog.FileName = AppContext.AppConfig.ProjectInfo.ProjectTitle & "__StructureAllTable"
+            SaveDialog.Filter = "PDF (*.pdf)|*.pdf"
+            SaveDialog.FileName = AppContext.AppConfig.ProjectInfo.ProjectTitle & "__StructureAllTable"
 
 
             ' Rows are built and the file is written only when the user confirms a file name.
             ' Cancelling skips straight to hiding the progress bar.
-            If (SaveFileDialog.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
+            If (SaveDialog.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
 
                 Dim i As Integer
                 For i = 0 To tlScheme.Nodes.Count - 1
@@ -252,17 +247,16 @@ Partial Public Class frmMain
 
                 ' The file is written before the prompt, so declining to open it still leaves the
                 ' PDF on disk.
-                rpt.ExportToPdf(SaveFileDialog.FileName)
+                rpt.ExportToPdf(SaveDialog.FileName)
                 printTool.Dispose()
 
                 If (DevExpress.XtraEditors.XtraMessageBox.Show("Export completed. Do you want to open the file?", "Export", MessageBoxButtons.YesNo) = System.Windows.Forms.DialogResult.Yes) Then
                     ' This opens the file with whatever program Windows associates with .pdf.
-                    Process.Start(SaveFileDialog.FileName)
+                    Process.Start(SaveDialog.FileName)
                 End If
 
             End If
 
-            SaveFileDialog = Nothing
             rpt.Dispose()
             beiProgressAction.Visibility = BarItemVisibility.Never
 

@@ -260,8 +260,8 @@ Partial Public Class frmMain
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
         End If
-        Dim FMDL As New frmModule
-        FMDL.ShowDialog()
+        Dim frm As New frmModule
+        frm.ShowDialog()
     End Sub
 
     Private Sub ShowDatabaseSchemeForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiScheme.ItemClick
@@ -269,8 +269,8 @@ Partial Public Class frmMain
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
         End If
-        Dim FDBS As New frmDataBaseScheme
-        FDBS.ShowDialog()
+        Dim frm As New frmDataBaseScheme
+        frm.ShowDialog()
     End Sub
 
     Private Sub ShowCreateSqlScriptForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiCreateSql.ItemClick
@@ -278,8 +278,8 @@ Partial Public Class frmMain
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
         End If
-        Dim frmQSL As New frmCreateSQLScript
-        frmQSL.ShowDialog()
+        Dim frm As New frmCreateSQLScript
+        frm.ShowDialog()
     End Sub
 
     Private Sub ShowDropSqlForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDrop.ItemClick
@@ -287,8 +287,8 @@ Partial Public Class frmMain
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
         End If
-        Dim fdrops As New frmDropSQL
-        fdrops.ShowDialog()
+        Dim frm As New frmDropSQL
+        frm.ShowDialog()
     End Sub
 
     Private Sub ShowDropAndCreateForm(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiDropAndCreate.ItemClick
@@ -296,8 +296,8 @@ Partial Public Class frmMain
             frmAlert.ShowMessage(ALERT_ACCESS_DENIED)
             Exit Sub
         End If
-        Dim frmS As New frmDropAndCreate
-        frmS.ShowDialog()
+        Dim frm As New frmDropAndCreate
+        frm.ShowDialog()
     End Sub
 
 
